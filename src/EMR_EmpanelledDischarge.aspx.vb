@@ -1,0 +1,66 @@
+Imports System.Web.Script.Serialization
+Imports System.Web.Services
+Imports System.IO
+Imports System.Data
+Imports System.Data.SqlClient
+Imports System.Web
+Imports System.Web.UI
+Imports System.Text
+Imports Cylaza.Mediware.CAS.Domain
+Imports Cylaza.Mediware.CAS.Core
+
+Partial Class EMR_EmpanelledDischarge
+    Inherits System.Web.UI.Page
+
+    <WebMethod()> _
+    Public Shared Function EmpanelledDischarge(ByVal paramData As Dictionary(Of String, String)) As Boolean
+
+        Dim objBaseClass As New OutPatientBLL
+        Dim dt As New DataTable
+        Dim StrB As New StringBuilder
+        Dim bl As Boolean
+        Dim objGenFun As New GenFunction
+        Dim objCAseSheetsDto As New EmpanelledDischargeDto()
+        Try
+            objCAseSheetsDto.PT_NO = paramData("PTNo")
+            objCAseSheetsDto.VisitNo = paramData("Visitno")
+            objCAseSheetsDto.EXTSLNO = paramData("EacSlno")
+            objCAseSheetsDto.DO_CODE = paramData("DocCode")
+            objCAseSheetsDto.Disc_Status = paramData("Status")
+            objCAseSheetsDto.Disc_Remarks = paramData("Remarks")
+            objGenFun.ConvertToDate(paramData("ProgresDate"), objCAseSheetsDto.PROGRESSDATE, "dd/MM/yyyy hh:mm tt")
+
+            objBaseClass.EmpanelledPatientDischarge(objCAseSheetsDto)
+
+        Catch ex As Exception
+            objGenFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+        End Try
+        bl = True
+        Return bl
+    End Function
+
+    Protected Sub EMR_EmpanelledDischarge_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Dim baseClassAccount As New PatientBLL
+        Dim dt As New DataTable
+        Dim ExistAdmn As String
+        Dim StrB As New StringBuilder
+
+        Try
+            ExistAdmn = baseClassAccount.PatientCheckAdmition(Request("DoCode"), Request("PT_No"), Request("VisitNo"))
+            If ExistAdmn = "ExistAdmn" Then
+                RunScript("ClearData();", True)
+            End If
+        Catch ex As Exception
+            Dim objGenFun As New GenFunction
+            objGenFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+        End Try
+    End Sub
+
+    Private Sub RunScript(ByVal Script As String, Optional ByVal addScriptTag As Boolean = False)
+        If addScriptTag Then
+            Script = "$(document).ready(function() {   " + Script + "});"
+        End If
+        ScriptManager.RegisterClientScriptBlock(Page, Me.GetType(), System.DateTime.Now.ToString("yyyyMMddHHmmss") & CStr(Rnd(1500)), Script, True)
+    End Sub
+
+End Class
