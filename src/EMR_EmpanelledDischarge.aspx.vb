@@ -22,7 +22,7 @@ Partial Class EMR_EmpanelledDischarge
         Dim objGenFun As New GenFunction
         Dim objCAseSheetsDto As New EmpanelledDischargeDto()
         Try
-            objCAseSheetsDto.PT_NO = paramData("PTNo")
+            objCAseSheetsDto.PT_NO = paramData("PtNo")
             objCAseSheetsDto.VisitNo = paramData("Visitno")
             objCAseSheetsDto.EXTSLNO = paramData("EacSlno")
             objCAseSheetsDto.DO_CODE = paramData("DocCode")
