@@ -11,7 +11,12 @@
     <link href="../css/EMRPatientRecord.css" rel="stylesheet" type="text/css" />
     <link href="../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css" rel="stylesheet" />
     <link href="../CSS/jquery.datetimepicker.css" rel="stylesheet" type="text/css" />
+    <script src="../Scripts/jquery.min.js" type="text/javascript"></script>
+    <script src="../Scripts/jquery-ui.min.js" type="text/javascript"></script>
     <script src="../Scripts/jquery-ui-timepicker-addon.min.js" type="text/javascript"></script>
+    <script src="../Scripts/php-date-formatter.min.js" type="text/javascript"></script>
+    <script src="../Scripts/jquery.mousewheel.min.js" type="text/javascript"></script>
+    <script src="../Scripts/jquery.datetimepicker.min.js" type="text/javascript"></script>
     <script type="text/javascript">
     $(function () {
 
@@ -32,11 +37,20 @@
             minDate: '<%=HttpUtility.JavaScriptStringEncode(Request("AdmitDate").split(" ")(0).trim)%>',
             formatDate: 'd/m/Y',
             maxDate: '<%=System.DateTime.Now.ToString("dd/MM/yyyy",  System.Globalization.CultureInfo.InvariantCulture)%>',
-
+            step: 10
 
         });
         $("#TxtDate").keypress(function () {
             return false;
+        });
+
+        // The discharge goes to the page method, not through a postback.
+        $("#btSave").removeAttr("onclick").click(Discharge);
+        $(document).keydown(function (e) {
+            if (e.altKey && e.which == 83) {
+                $("#btSave:visible").click();
+                return false;
+            }
         });
 
     });
@@ -73,6 +87,32 @@
         paramData.Visitno = '<%=HttpUtility.JavaScriptStringEncode(Request("Visitno"))%>'
         paramData.DocCode = '<%=HttpUtility.JavaScriptStringEncode(Request("docode"))%>'
         return paramData;
+    }
+
+    function ClearData() {
+        $("#TxtRemarks").val("");
+        $("#divDischarge").show();
+    }
+
+    function Discharge() {
+        $("#divSaveMessage, #divErrorMessage").hide();
+        if ($.trim($("#TxtDate").val()) == "") {
+            $("#divErrorMessage").text("Date is mandatory").show();
+            return;
+        }
+        var paramData = GetDischargeData();
+        paramData.Status = 'Y';
+        paramData.Remarks = $("#TxtRemarks").val();
+        paramData.ProgresDate = $("#TxtDate").val();
+        $.ajax({
+            type: "POST",
+            url: "EmpanelledDischarge.aspx/EmpanelledDischarge",
+            data: JSON.stringify({ paramData: paramData }),
+            contentType: "application/json; charset=utf-8",
+            dataType: "json",
+            success: function () { $("#divSaveMessage").show(); },
+            error: function () { $("#divErrorMessage").text("Discharge failed").show(); }
+        });
     }
 
     </script>
