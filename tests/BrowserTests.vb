@@ -11,6 +11,8 @@ Public Class BrowserTests
     Implements IDisposable
 
     Private ReadOnly driver As ChromeDriver
+    ' Up to three days back, within this month, so that the picker shows all the days that it offers.
+    Private ReadOnly admitted As Date = Date.Today.AddDays(-Math.Min(3, Date.Today.Day - 1))
 
     Public Sub New()
         Dim options As New ChromeOptions With {.BinaryLocation = "/usr/bin/chromium"}
@@ -25,7 +27,7 @@ Public Class BrowserTests
 
     Private Function Open(ByVal PtNo As String, ByVal AdmitStatus As String) As IWebElement
         driver.Navigate().GoToUrl(Url & "/EMR/EmpanelledDischarge.aspx?pt_no=" & PtNo & "&Visitno=V1&extslno=E1&DoCode=D1&AdmitDate=" &
-                                  Date.Today.AddDays(-3).ToString("dd/MM/yyyy") & "%2009:30%20AM&admitstatus=" & AdmitStatus)
+                                  admitted.ToString("dd/MM/yyyy") & "%2009:30%20AM&admitstatus=" & AdmitStatus)
         Return driver.FindElement(By.Id("TxtDate"))
     End Function
 
@@ -33,10 +35,10 @@ Public Class BrowserTests
         Return New WebDriverWait(driver, TimeSpan.FromSeconds(10)).Until(Function(d) d.FindElement(By.CssSelector(Selector)).Displayed)
     End Function
 
-    ''' <summary>Clicks a cell of the picker, which redraws its cells now and then.</summary>
+    ''' <summary>Clicks a cell of the picker, once it shows; it redraws its cells now and then.</summary>
     Private Sub Pick(ByVal Selector As String)
         Dim wait As New WebDriverWait(driver, TimeSpan.FromSeconds(10))
-        wait.IgnoreExceptionTypes(GetType(StaleElementReferenceException))
+        wait.IgnoreExceptionTypes(GetType(StaleElementReferenceException), GetType(ElementNotInteractableException))
         wait.Until(Function(d)
                        d.FindElement(By.CssSelector(Selector)).Click()
                        Return True
@@ -56,13 +58,13 @@ Public Class BrowserTests
 
         TxtDate.Click()
         Assert.True(Shown(".xdsoft_datetimepicker"))
-        Assert.Equal(4, driver.FindElements(By.CssSelector(".xdsoft_date:not(.xdsoft_disabled)")).Count)
+        Assert.Equal((Date.Today - admitted).Days + 1, driver.FindElements(By.CssSelector(".xdsoft_date:not(.xdsoft_disabled)")).Count)
         Assert.Equal("0:0,0:10,0:20,0:30,0:40,0:50,1:0", driver.ExecuteScript("return $('.xdsoft_time').map(function () { return $(this).data('hour') + ':' + $(this).data('minute'); }).get().slice(0, 7).join();"))
         Assert.Equal(144L, driver.ExecuteScript("return $('.xdsoft_time').length;"))
         Pick(".xdsoft_date:not(.xdsoft_disabled)")
         Pick(".xdsoft_time.xdsoft_current")
         Dim picked = TxtDate.GetAttribute("value")
-        Assert.Matches("^" & Date.Today.AddDays(-3).ToString("dd/MM/yyyy") & " (0\d|1[0-2]):\d0 (AM|PM)$", picked)
+        Assert.Matches("^" & admitted.ToString("dd/MM/yyyy") & " (0\d|1[0-2]):\d0 (AM|PM)$", picked)
         driver.FindElement(By.Id("TxtRemarks")).SendKeys("Recovered")
         driver.FindElement(By.Id("btSave")).Click()
 
@@ -82,15 +84,24 @@ Public Class BrowserTests
     End Sub
 
     <Fact>
-    Public Sub Discharge_WithAnEmptyDate_ShowsTheErrorAndStoresNothing()
+    Public Sub Discharge_WithAnEmptyDate_ShowsTheErrorAndStoresNothingUntilADateIsPicked()
         Dim PtNo = NewPatient()
         Admit(PtNo, "V1", "D1")
-        Open(PtNo, "Y").Clear()
+        Dim TxtDate = Open(PtNo, "Y")
+        TxtDate.Clear()
 
         driver.FindElement(By.Id("btSave")).Click()
 
         Assert.True(Shown("#divErrorMessage"))
         Assert.False(driver.FindElement(By.Id("divSaveMessage")).Displayed)
         Assert.Null(StoredDischarge(PtNo))
+
+        TxtDate.Click()
+        Pick(".xdsoft_date.xdsoft_today")
+        driver.FindElement(By.Id("btSave")).Click()
+
+        Assert.True(Shown("#divSaveMessage"))
+        Assert.False(driver.FindElement(By.Id("divErrorMessage")).Displayed)
+        Assert.NotNull(StoredDischarge(PtNo))
     End Sub
 End Class
