@@ -51,8 +51,7 @@ Public Class BrowserTests
 
     <Fact>
     Public Sub Discharge_PickedDateAndRemarks_AreStoredByTheButtonAndByAltS()
-        Dim PtNo = NewPatient()
-        Admit(PtNo, "V1", "D1")
+        Dim PtNo = AdmittedPatient()
         Dim TxtDate = Open(PtNo, "Y")
         Assert.StartsWith(Date.Now.ToString("dd/MM/yyyy"), TxtDate.GetAttribute("value"))
 
@@ -73,8 +72,7 @@ Public Class BrowserTests
         Open(PtNo, "")
         Assert.False(driver.FindElement(By.Id("divDischarge")).Displayed)
 
-        Dim Other = NewPatient()
-        Admit(Other, "V1", "D1")
+        Dim Other = AdmittedPatient()
         Dim OtherDate = Open(Other, "").GetAttribute("value")
         driver.FindElement(By.Id("TxtRemarks")).SendKeys("By key")
         Call New Actions(driver).KeyDown(Keys.Alt).SendKeys("s").KeyUp(Keys.Alt).Perform()
@@ -85,8 +83,7 @@ Public Class BrowserTests
 
     <Fact>
     Public Sub Discharge_WithAnEmptyDate_ShowsTheErrorAndStoresNothingUntilADateIsPicked()
-        Dim PtNo = NewPatient()
-        Admit(PtNo, "V1", "D1")
+        Dim PtNo = AdmittedPatient()
         Dim TxtDate = Open(PtNo, "Y")
         TxtDate.Clear()
 

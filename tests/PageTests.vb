@@ -7,8 +7,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub OpenPage_ForAnOpenAdmission_SetsTheDatesAndRegistersClearData()
-        Dim PtNo = NewPatient()
-        Admit(PtNo, "V1", "D1")
+        Dim PtNo = AdmittedPatient()
         Dim today = Date.Now.ToString("dd/MM/yyyy")
 
         Dim html = OpenPage(Query(PtNo))
@@ -23,8 +22,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub Discharge_WithThePageKeys_IsStoredAndClosesTheAdmission()
-        Dim PtNo = NewPatient()
-        Admit(PtNo, "V1", "D1")
+        Dim PtNo = AdmittedPatient()
 
         Dim answer = PostDischarge("{""paramData"":{""PtNo"":""" & PtNo & """,""EacSlno"":""E1"",""Visitno"":""V1"",""DocCode"":""D1""," &
                                    """Status"":""Y"",""Remarks"":""Recovered"",""ProgresDate"":""15/12/2026 03:40 PM""}}")

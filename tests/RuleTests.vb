@@ -4,9 +4,7 @@ Public Class RuleTests
     <Fact>
     Public Sub PatientCheckAdmition_AnswersExistAdmnOnlyForAnUndischargedAdmissionUnderThatDoctor()
         Dim objBLL As New PatientBLL
-        Dim Open = NewPatient(), Discharged = NewPatient()
-        Admit(Open, "V1", "D1")
-        Admit(Discharged, "V1", "D1")
+        Dim Open = AdmittedPatient(), Discharged = AdmittedPatient()
         Execute("INSERT INTO discharges (pt_no, visit_no, disc_status) VALUES (@p0, 'V1', 'Y')", Discharged)
 
         Assert.Equal("ExistAdmn", objBLL.PatientCheckAdmition("D1", Open, "V1"))

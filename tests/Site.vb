@@ -17,9 +17,12 @@ Module Site
         Return "T" & Guid.NewGuid().ToString("N").Substring(0, 10)
     End Function
 
-    Sub Admit(ByVal PtNo As String, ByVal VisitNo As String, ByVal DoCode As String)
-        Execute("INSERT INTO admissions (pt_no, visit_no, do_code) VALUES (@p0, @p1, @p2)", PtNo, VisitNo, DoCode)
-    End Sub
+    ''' <summary>A new patient, admitted for visit V1 under doctor D1.</summary>
+    Function AdmittedPatient() As String
+        Dim PtNo = NewPatient()
+        Execute("INSERT INTO admissions (pt_no, visit_no, do_code) VALUES (@p0, 'V1', 'D1')", PtNo)
+        Return PtNo
+    End Function
 
     Function Execute(ByVal Sql As String, ParamArray Values() As Object) As Object
         Using con As New SqliteConnection("Data Source=" & Path.Combine(AppData, "emr.db")), cmd = con.CreateCommand()
