@@ -31,11 +31,11 @@ Partial Class EMR_EmpanelledDischarge
             objGenFun.ConvertToDate(paramData("ProgresDate"), objCAseSheetsDto.PROGRESSDATE, "dd/MM/yyyy hh:mm tt")
 
             objBaseClass.EmpanelledPatientDischarge(objCAseSheetsDto)
+            bl = True
 
         Catch ex As Exception
             objGenFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
-        bl = True
         Return bl
     End Function
 

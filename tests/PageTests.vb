@@ -34,12 +34,12 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub Discharge_LackingAKey_IsLoggedAndStillAnswersTrue()
+    Public Sub Discharge_LackingAKey_IsLoggedAndAnswersFalse()
         Dim LogFile = Path.Combine(AppData, "ErrorLog.txt")
         Dim before = If(File.Exists(LogFile), New FileInfo(LogFile).Length, 0)
         Dim PtNo = NewPatient()
 
-        Assert.Equal("{""d"":true}", PostDischarge("{""paramData"":{""PtNo"":""" & PtNo & """,""EacSlno"":""E1"",""Visitno"":""V1""}}"))
+        Assert.Equal("{""d"":false}", PostDischarge("{""paramData"":{""PtNo"":""" & PtNo & """,""EacSlno"":""E1"",""Visitno"":""V1""}}"))
 
         Dim logged As String
         Using reader As New StreamReader(LogFile)

@@ -129,7 +129,7 @@ Namespace ASP
             parameterContainer.Controls(4).RenderControl(__w)
             ' The resource text is the markup file EMR/EmpanelledDischarge.aspx itself. Each slice
             ' is the byte offset and length of the markup between the server parts around it:
-            ' 752 + 5 here, and so on up to 8440 + 56. Changing the markup means shifting every
+            ' 752 + 5 here, and so on up to 8570 + 56. Changing the markup means shifting every
             ' offset after the change, including those in CreateResourceBasedLiteralControl.
             Me.WriteUTF8ResourceString(__w, 752, 5, True)
             parameterContainer.Controls(5).RenderControl(__w)
@@ -144,22 +144,21 @@ Namespace ASP
             ' example 15:05 is written as "03:05 PM".
             __w.Write(Date.Now.ToString("dd/MM/yyyy hh:mm tt"))
             __w.Write("');" & vbCrLf & vbCrLf & "        $('#TxtDate').datetimepicker({" & vbCrLf & "            format: 'd/m/Y h:i A'," & vbCrLf & "            timepicker: true," & vbCrLf & "            minDate: '")
-            ' If AdmitDate is absent, Split is called on Nothing and rendering throws. Otherwise
-            ' only the text before the first space is kept, so the picker's lower bound is the
-            ' admission day with no time part.
-            __w.Write(HttpUtility.JavaScriptStringEncode(Request("AdmitDate").Split(" "c)(0).Trim()))
+            ' Only the text before the first space is kept, so the picker's lower bound is the
+            ' admission day with no time part. A missing AdmitDate is written as an empty string.
+            __w.Write(HttpUtility.JavaScriptStringEncode(If(Request("AdmitDate"), "").Split(" "c)(0).Trim()))
             __w.Write("'," & vbCrLf & "            formatDate: 'd/m/Y'," & vbCrLf & "            maxDate: '")
             ' The invariant culture keeps "/" literal, so maxDate always reads as day/month/year
             ' for today with no time part.
             __w.Write(Date.Now.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture))
-            Me.WriteUTF8ResourceString(__w, 2087, 816, True)
+            Me.WriteUTF8ResourceString(__w, 2095, 816, True)
             ' Request(...) looks the name up in the query string, form, cookies and server
             ' variables in that order. DoCode and docode resolve to the same value because the
             ' lookup ignores case.
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("DoCode")))
             __w.Write("' + ""&ctrlId="" + $(this).attr(""id"");" & vbCrLf & "                        }" & vbCrLf & "                        else {" & vbCrLf & "                            RequestUrl = ""../AjaxRequest.aspx?ReqType=EMR-GetDoctor&Word="" + escape(sCurWord) + ""&DoCode="" + '")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("DoCode")))
-            Me.WriteUTF8ResourceString(__w, 3239, 471, True)
+            Me.WriteUTF8ResourceString(__w, 3247, 471, True)
             ' These four values fill GetDischargeData's paramData in the page script. Each stays a
             ' single-quoted literal only because it is encoded here.
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("pt_no")))
@@ -169,7 +168,7 @@ Namespace ASP
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("Visitno")))
             __w.Write("'" & vbCrLf & "        paramData.DocCode = '")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("docode")))
-            Me.WriteUTF8ResourceString(__w, 4036, 2105, True)
+            Me.WriteUTF8ResourceString(__w, 4044, 2227, True)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -282,8 +281,8 @@ Namespace ASP
             dateCtrl = Me.__BuildControlTxtDate()
             parser.AddParsedSubObject(dateCtrl)
             ' The markup between the date input and the remarks textarea comes from resource slice
-            ' 7806 + 308.
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(7806, 308, True))
+            ' 7936 + 308.
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(7936, 308, True))
             remarksCtrl = Me.__BuildControlTxtRemarks()
             parser.AddParsedSubObject(remarksCtrl)
             parser.AddParsedSubObject(New LiteralControl("</td>" & vbCrLf & "            </tr>" & vbCrLf & "          " & vbCrLf & "        </table>" & vbCrLf & "        "))
@@ -302,9 +301,9 @@ Namespace ASP
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; padding: 2px !important;box-sizing:border-box;margin-top:16px")
             Dim carePlanCtrl As HtmlGenericControl
             Dim parser As IParserAccessor = ctrl
-            ' The fieldset and legend markup that opens SummaryDiv comes from resource slice 7283
+            ' The fieldset and legend markup that opens SummaryDiv comes from resource slice 7413
             ' + 177.
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(7283, 177, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(7413, 177, True))
             carePlanCtrl = Me.__BuildControlDivCarePlanIP()
             parser.AddParsedSubObject(carePlanCtrl)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
@@ -333,9 +332,9 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
             summaryCtrl = Me.__BuildControlSummaryDiv()
             parser.AddParsedSubObject(summaryCtrl)
-            ' The divDischarge wrapper around the save button comes from resource slice 8440 +
+            ' The divDischarge wrapper around the save button comes from resource slice 8570 +
             ' 56. The closing tag is written after the button.
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(8440, 56, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(8570, 56, True))
             saveCtrl = Me.__BuildControlbtSave()
             parser.AddParsedSubObject(saveCtrl)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    </div>" & vbCrLf & "    "))

@@ -34,7 +34,7 @@
         $('#TxtDate').datetimepicker({
             format: 'd/m/Y h:i A',
             timepicker: true,
-            minDate: '<%=HttpUtility.JavaScriptStringEncode(Request("AdmitDate").split(" ")(0).trim)%>',
+            minDate: '<%=HttpUtility.JavaScriptStringEncode(If(Request("AdmitDate"), "").split(" ")(0).trim)%>',
             formatDate: 'd/m/Y',
             maxDate: '<%=System.DateTime.Now.ToString("dd/MM/yyyy",  System.Globalization.CultureInfo.InvariantCulture)%>',
             step: 10
@@ -110,7 +110,10 @@
             data: JSON.stringify({ paramData: paramData }),
             contentType: "application/json; charset=utf-8",
             dataType: "json",
-            success: function () { $("#divSaveMessage").show(); },
+            success: function (r) {
+                if (r.d) { $("#divSaveMessage").show(); }
+                else { $("#divErrorMessage").text("Discharge failed").show(); }
+            },
             error: function () { $("#divErrorMessage").text("Discharge failed").show(); }
         });
     }
