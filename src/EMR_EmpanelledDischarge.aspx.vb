@@ -1,11 +1,9 @@
 Imports System.Web.Script.Serialization
 Imports System.Web.Services
 Imports System.IO
-Imports System.Data
 Imports System.Data.SqlClient
 Imports System.Web
 Imports System.Web.UI
-Imports System.Text
 Imports Cylaza.Mediware.CAS.Domain
 Imports Cylaza.Mediware.CAS.Core
 
@@ -16,21 +14,19 @@ Partial Class EMR_EmpanelledDischarge
     Public Shared Function EmpanelledDischarge(ByVal paramData As Dictionary(Of String, String)) As Boolean
 
         Dim objBaseClass As New OutPatientBLL
-        Dim dt As New DataTable
-        Dim StrB As New StringBuilder
         Dim bl As Boolean
         Dim objGenFun As New GenFunction
-        Dim objCAseSheetsDto As New EmpanelledDischargeDto()
+        Dim objDischargeDto As New EmpanelledDischargeDto()
         Try
-            objCAseSheetsDto.PT_NO = paramData("PtNo")
-            objCAseSheetsDto.VisitNo = paramData("Visitno")
-            objCAseSheetsDto.EXTSLNO = paramData("EacSlno")
-            objCAseSheetsDto.DO_CODE = paramData("DocCode")
-            objCAseSheetsDto.Disc_Status = paramData("Status")
-            objCAseSheetsDto.Disc_Remarks = paramData("Remarks")
-            objGenFun.ConvertToDate(paramData("ProgresDate"), objCAseSheetsDto.PROGRESSDATE, "dd/MM/yyyy hh:mm tt")
+            objDischargeDto.PT_NO = paramData("PtNo")
+            objDischargeDto.VisitNo = paramData("Visitno")
+            objDischargeDto.EXTSLNO = paramData("EacSlno")
+            objDischargeDto.DO_CODE = paramData("DocCode")
+            objDischargeDto.Disc_Status = paramData("Status")
+            objDischargeDto.Disc_Remarks = paramData("Remarks")
+            objGenFun.ConvertToDate(paramData("ProgresDate"), objDischargeDto.PROGRESSDATE, "dd/MM/yyyy hh:mm tt")
 
-            objBaseClass.EmpanelledPatientDischarge(objCAseSheetsDto)
+            objBaseClass.EmpanelledPatientDischarge(objDischargeDto)
             bl = True
 
         Catch ex As Exception
@@ -41,9 +37,7 @@ Partial Class EMR_EmpanelledDischarge
 
     Protected Sub EMR_EmpanelledDischarge_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim baseClassAccount As New PatientBLL
-        Dim dt As New DataTable
         Dim ExistAdmn As String
-        Dim StrB As New StringBuilder
 
         Try
             ExistAdmn = baseClassAccount.PatientCheckAdmition(Request("DoCode"), Request("PT_No"), Request("VisitNo"))
